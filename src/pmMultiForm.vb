@@ -1,0 +1,98 @@
+Module pmMultiForm
+    Dim place, i, temp, rand, numerator, denominator, count As Integer
+    Dim questionIndex(), answerIndex() As Integer
+    Dim tempNumber, tempAnswer As Decimal
+
+    Public wsQues()() As String
+    Public wsAns()() As String
+    Public wsLetter()() As String
+    Public wsAnswerPos()()() As String
+    Public tempAnswerPos()()() As String
+    Public wsP()() As String
+
+    Public numberOfForms As Integer
+
+    Sub multiForm()
+        Dim y As Integer = 0
+        numberOfForms = Val(fPreview.numForms.SelectedItem)
+
+        For x = 0 To numberOfForms - 1
+            ' ReDim Preserve grows each outer array by one per form, keeping the forms already
+            ' built.
+            ReDim Preserve wsAnswerPos(x)
+            ReDim Preserve wsQues(x)
+            ReDim Preserve wsAns(x)
+            ReDim Preserve wsLetter(x)
+            ReDim Preserve tempAnswerPos(x)
+            ReDim Preserve wsP(x)
+
+            'creates increasing array starting at 0
+            For z = 0 To question.Length - 1
+                ReDim Preserve questionIndex(z)
+                questionIndex(z) = z
+            Next
+
+            'scrambles the array randomly 
+            For Each element In questionIndex
+                ' element is used as an index. This works because the array always holds a
+                ' permutation of 0 to n-1, so swaps never lose a question.
+                rand = Int(Rnd() * question.Length)
+                temp = questionIndex(element)
+                questionIndex(element) = questionIndex(rand)
+                questionIndex(rand) = temp
+            Next
+
+            'sets up questions with original order
+            For y = 0 To totalQuestions - 1
+                ReDim Preserve wsAnswerPos(x)(y)
+                ReDim Preserve wsQues(x)(y)
+                ReDim Preserve wsAns(x)(y)
+                ReDim Preserve wsLetter(x)(y)
+                ReDim Preserve wsP(x)(y)
+                ReDim Preserve tempAnswerPos(x)(y)
+
+                'loads ques & ans based on arranged order of index
+                wsQues(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, question(questionIndex(y)), question(y))
+                ' The same index is used across all parallel arrays, so each question stays with
+                ' its answer, choices, letter and p.
+                wsAns(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, answer(questionIndex(y)), answer(y))
+                wsAnswerPos(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, answerPos(questionIndex(y)), answerPos(y))
+                tempAnswerPos(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, answerPos(questionIndex(y)), answerPos(y))
+                wsLetter(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, letter(questionIndex(y)), letter(y))
+                wsP(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, p(questionIndex(y)), p(y))
+
+                If fPreview.toggleAnswers.Checked = True Then
+                    For z = 0 To 3
+                        ReDim Preserve answerIndex(z)
+                        answerIndex(z) = z
+                    Next
+
+                    For Each element In answerIndex
+                        ' Each question has exactly four answer choices.
+                        rand = Int(Rnd() * 4)
+                        temp = answerIndex(element)
+                        answerIndex(element) = answerIndex(rand)
+                        answerIndex(rand) = temp
+                    Next
+
+                    'for order of answers
+                    For z = 0 To 3
+                        ReDim Preserve wsAnswerPos(x)(y)(z)
+                        ' Writes go to the array ReDim Preserve allocates, and reads come from
+                        ' tempAnswerPos, so the shuffle never reads a slot it already overwrote.
+                        wsAnswerPos(x)(y)(z) = tempAnswerPos(x)(y)(answerIndex(z))
+
+                        'at the end of the loop getLetter()
+                        If answerIndex(z) = wsP(x)(y) Then
+                            wsLetter(x)(y) = getLetter(z)
+                        End If
+                    Next
+                End If
+            Next
+        Next
+
+        ' Shows the first form once all forms are built.
+        createWorksheet(0)
+    End Sub
+
+End Module
