@@ -513,7 +513,7 @@ Partial Class fPreview
         '
         Me.multChoice.AutoSize = True
         Me.multChoice.BackColor = System.Drawing.Color.Transparent
-        Me.multChoice.Checked = True
+        Me.multChoice.Checked = Not My.MySettings.Default.keepChoice
         Me.multChoice.Location = New System.Drawing.Point(11, 4)
         Me.multChoice.Name = "multChoice"
         Me.multChoice.Size = New System.Drawing.Size(97, 17)

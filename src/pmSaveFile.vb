@@ -36,7 +36,7 @@ Module pmSaveFile
                         wsName = If(saveType = 1, tempName & ".pdf", (tempName & " ") & page & ".pdf")
 
                         pdfClass.toPDF(.questionPreview, 0.5, 0.5, 0.5, 0.5, 8.5, 11, "", "", wsName)
-                        .saveAllButton.Enabled = IIf(.numForms.SelectedIndex > 1, True, False)
+                        .saveAllButton.Enabled = IIf(.numForms.SelectedIndex > 0, True, False)
                         .saveOneOnly.Enabled = True
                     Next
                 End If
