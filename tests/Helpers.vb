@@ -17,13 +17,15 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Disposes the forms while their fonts are alive; left to the finalizers, Mono's text boxes
-    ''' may reach fonts already finalized and end the run.
+    ''' Disposes the forms while their fonts are alive (left to the finalizers, Mono's text boxes
+    ''' may reach fonts already finalized and end the run), and puts the settings the forms are
+    ''' bound to back to their defaults.
     ''' </summary>
     Sub closeForms()
         WindowsApplication1.My.MyProject.Forms.fPreview = Nothing
         WindowsApplication1.My.MyProject.Forms.fHeader = Nothing
         WindowsApplication1.My.MyProject.Forms.fLargePreview = Nothing
+        WindowsApplication1.My.MySettings.Default.Reset()
     End Sub
 
     ''' <summary>

@@ -6,34 +6,30 @@ Public Class MainWindowTests
 
     <Fact>
     Sub StartOpensMainWindowWithLastRunSettings()
+        closeForms()
         Dim settings = WindowsApplication1.My.MySettings.Default
-        Try
-            settings.keepChoice = True
-            settings.keepRatio = CheckState.Checked
-            settings.keepReduce = CheckState.Checked
-            settings.checkStatus = CheckState.Checked
-            settings.Save()
-            settings.Reload()
-            WindowsApplication1.My.MyProject.Forms.fPreview = Nothing
+        settings.keepChoice = True
+        settings.keepRatio = CheckState.Checked
+        settings.keepReduce = CheckState.Checked
+        settings.checkStatus = CheckState.Checked
+        settings.Save()
+        settings.Reload()
 
-            Dim app As New WindowsApplication1.My.MyApplication
-            GetType(WindowsFormsApplicationBase).GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
-            Dim main As fPreview = GetType(WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(app)
-            main.Show()
+        Dim app As New WindowsApplication1.My.MyApplication
+        GetType(WindowsFormsApplicationBase).GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
+        Dim main As fPreview = GetType(WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(app)
+        main.Show()
 
-            Assert.True(main.openEnded.Checked)
-            Assert.False(main.multChoice.Checked)
-            Assert.Equal(30D, main.maxProblems.Maximum)
-            Assert.True(main.ratioAbove1.Checked)
-            Assert.True(main.reduceOption.Checked)
-            Assert.True(main.hints.Checked)
-            Assert.Equal("Turn on mouse tips.", main.hints.Text)
-            Assert.False(main.ToolTip1.Active)
-            Assert.NotNull(main.ratioAbove1.BackgroundImage)
-            Assert.True(main.ToolStrip1.Visible And main.Panel1.Visible And main.Panel2.Visible)
-        Finally
-            settings.Reset()
-        End Try
+        Assert.True(main.openEnded.Checked)
+        Assert.False(main.multChoice.Checked)
+        Assert.Equal(30D, main.maxProblems.Maximum)
+        Assert.True(main.ratioAbove1.Checked)
+        Assert.True(main.reduceOption.Checked)
+        Assert.True(main.hints.Checked)
+        Assert.Equal("Turn on mouse tips.", main.hints.Text)
+        Assert.False(main.ToolTip1.Active)
+        Assert.NotNull(main.ratioAbove1.BackgroundImage)
+        Assert.True(main.ToolStrip1.Visible And main.Panel1.Visible And main.Panel2.Visible)
     End Sub
 
     <Fact>
