@@ -29,8 +29,8 @@ Module Helpers
     End Sub
 
     ''' <summary>
-    ''' Waits in the background for the visible window named title, focuses it and types keys
-    ''' (xdotool key names), as a user answering the dialog.
+    ''' Waits in the background for the visible window named title, focuses it, types text (if
+    ''' any) and presses Return, as a user answering the dialog.
     ''' </summary>
     Sub answerDialog(title As String, Optional text As String = "")
         Dim typing As String = IIf(text = "", "", " type '" & text & "'")
