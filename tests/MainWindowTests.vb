@@ -130,26 +130,4 @@ Public Class MainWindowTests
         main.hints.Checked = False
         Assert.True(main.ToolTip1.Active)
     End Sub
-
-    <Fact(Skip:="Mono 6.8's Process.Start hands no URL to xdg-open; it fails with 'Cannot find the specified file'.")>
-    Sub WebLinkHandsTheAddressToTheBrowser()
-        ' The desktop's browser is replaced by a script that writes down the address it is given.
-        Dim browser As String = newFolder()
-        Dim opened As String = IO.Path.Combine(browser, "opened")
-        IO.File.WriteAllText(IO.Path.Combine(browser, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & opened & "'" & vbLf)
-        Process.Start("chmod", "+x " & IO.Path.Combine(browser, "xdg-open")).WaitForExit()
-        Dim path As String = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", browser & ":" & path)
-        Try
-            Dim main = openMain()
-            main.ToolStripLabel1.PerformClick()
-            For wait As Integer = 1 To 50
-                If IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened) <> "" Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
-            Assert.Equal("http://www.ralnonix.example", IO.File.ReadAllText(opened).Trim())
-        Finally
-            Environment.SetEnvironmentVariable("PATH", path)
-        End Try
-    End Sub
 End Class

@@ -14,6 +14,11 @@ Namespace My
             End Get
         End Property
 
+        ' Mono writes a collection setting changed in place (Clear, Add) only once it is assigned.
+        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            Me.comboBoxCollection = Me.comboBoxCollection
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("")> _
         Public Property keepText() As String
