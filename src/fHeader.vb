@@ -31,14 +31,13 @@ Public Class fHeader
             dummyTitle = title.Text
             title.Text = ""
             ' With a 25-character title and a 10-character standard, 35 exceeds 30, so overlength
-            ' is 30 - 25 + 10 = 15; at 30 or under it is 0.
-            overlength = IIf(Len(dummyTitle) + Len(stateStandards.Text) > 30, 30 - Len(dummyTitle) + Len(stateStandards.Text), 0)
+            ' is 25 + 10 - 30 = 5; at 30 or under it is 0.
+            overlength = IIf(Len(dummyTitle) + Len(stateStandards.Text) > 30, Len(dummyTitle) + Len(stateStandards.Text) - 30, 0)
             'Everything below just modifies the title box.
             If overlength > 0 Then
-                ' Drops as many characters as the standard has, stopping one short of the end,
-                ' then appends the standard. Remove needs the old title to be longer than the
-                ' standard.
-                title.Text = dummyTitle.Remove(Len(dummyTitle) - Len(stateStandards.Text) - 1, Len(stateStandards.Text)) & " " & stateStandards.Text
+                ' Cuts overlength characters, and one more for the space, from the old title's end,
+                ' so the three make 30; none of the title is left when the standard fills 30.
+                title.Text = dummyTitle.Remove(Math.Max(Len(dummyTitle) - overlength - 1, 0)) & " " & stateStandards.Text
             Else
                 title.Text = dummyTitle & " " & stateStandards.SelectedItem
             End If
@@ -67,8 +66,8 @@ Public Class fHeader
     End Sub
 
     Private Sub addStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addStandard.Click
-        ' Only an empty box is refused; the placeholder text passes this check.
-        If newStandard.Text = "" Then
+        ' An empty box and the placeholder text are refused.
+        If newStandard.Text = "" Or newStandard.Text = "Type here to add." Then
             MsgBox("You need to enter a standard.")
             newStandard.Focus()
 

@@ -259,7 +259,7 @@ Public Class fPreview
             number = numerator.Value / denominator.Value
         End If
         ToolTip1.SetToolTip(ratioToDecimal, numerator.Value & "/" & denominator.Value & " = " & Math.Round(numerator.Value / denominator.Value, place))
-        ToolTip1.SetToolTip(ratioToPercent, numerator.Value & "/" & denominator.Value & " = " & Math.Round(numerator.Value / denominator.Value, place))
+        ToolTip1.SetToolTip(ratioToPercent, numerator.Value & "/" & denominator.Value & " = " & Math.Round(numerator.Value / denominator.Value, place) * 100 & "%")
         ToolTip1.SetToolTip(integerToInteger, numerator.Value & " is what percent of " & denominator.Value & "?")
         ToolTip1.SetToolTip(denominator, "The denominator will be between 1 and " & denominator.Value & " both inclusive.")
         ToolTip1.SetToolTip(integerToInteger, numerator.Value & " is what percent of " & denominator.Value & "?")
@@ -285,10 +285,11 @@ Public Class fPreview
 
             ' createWorksheet takes a 0-based form index, hence the minus one.
             createWorksheet(pageNum.Value - 1)
+            ' Coloured before createView copies the worksheet, as Generate does.
+            If questRepeat.Count > 0 Then
+                Call colorText()
+            End If
             createView()
-        End If
-        If questRepeat.Count > 0 Then
-            Call colorText()
         End If
 
     End Sub
@@ -441,8 +442,8 @@ Public Class fPreview
         If Val(total.Text) > maxProblems.Value Then
 
             ' Estimates pages from the question total. With 20 questions and 14 per page,
-            ' Truncate(20/14) + 1 = 2.
-            totalPagez.Text = System.Math.Truncate((Val(total.Text) / maxProblems.Value)) + 1
+            ' Ceiling(20/14) = 2; 28 questions also take 2.
+            totalPagez.Text = System.Math.Ceiling((Val(total.Text) / maxProblems.Value))
         ElseIf Val(total.Text) > 0 And Val(total.Text) <= maxProblems.Value Then
             totalPagez.Text = "1"
         Else

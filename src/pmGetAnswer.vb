@@ -36,6 +36,8 @@ Module pmGetAnswer
                         ' keeps that denominator and moves only the numerator.
                         If reduced = False And (questionType = 3 Or questionType = 4) Then
                             Do
+                                ' Each candidate is judged afresh, also after the outer test refused one.
+                                toggleDuplicate = False
                                 ' Random.Next excludes its upper bound, so this draws from tempNum
                                 ' - 10 to tempNum + 10.
                                 secondTemp = randum.Next(tempNum - 10, tempNum + 11)

@@ -33,10 +33,10 @@ Module pmMultiForm
             Next
 
             'scrambles the array randomly 
-            For Each element In questionIndex
-                ' element is used as an index. This works because the array always holds a
-                ' permutation of 0 to n-1, so swaps never lose a question.
-                rand = Int(Rnd() * question.Length)
+            For element = questionIndex.Length - 1 To 1 Step -1
+                ' Each position from the end swaps with a random one at or before it, so every
+                ' order is equally likely.
+                rand = Int(Rnd() * (element + 1))
                 temp = questionIndex(element)
                 questionIndex(element) = questionIndex(rand)
                 questionIndex(rand) = temp
@@ -67,9 +67,9 @@ Module pmMultiForm
                         answerIndex(z) = z
                     Next
 
-                    For Each element In answerIndex
-                        ' Each question has exactly four answer choices.
-                        rand = Int(Rnd() * 4)
+                    For element = 3 To 1 Step -1
+                        ' Each question has exactly four answer choices, shuffled as the questions.
+                        rand = Int(Rnd() * (element + 1))
                         temp = answerIndex(element)
                         answerIndex(element) = answerIndex(rand)
                         answerIndex(rand) = temp

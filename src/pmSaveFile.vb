@@ -16,8 +16,10 @@ Module pmSaveFile
             saveFile.InitialDirectory = (Environ("userprofile") & "\Desktop")
             i = IIf(saveType = 1, .pageNum.Value, .pageNum.Maximum)
             If saveFile.ShowDialog() = Windows.Forms.DialogResult.OK And saveFile.FileName <> "" Then
-                ' Nothing is saved when a file named FileName plus ".pdf" already exists.
-                If Not System.IO.File.Exists(saveFile.FileName & ".pdf") Then
+                ' Nothing is saved when a file it would write already exists: for this form, FileName
+                ' plus ".pdf" (the dialog asks before FileName itself is replaced); for every form,
+                ' "<name> 1.pdf", which each such save writes.
+                If Not System.IO.File.Exists(IIf(saveType = 1, saveFile.FileName, System.IO.Path.ChangeExtension(saveFile.FileName, Nothing) & " 1") & ".pdf") Then
                     For page = i To IIf(saveType = 1, .pageNum.Value, 1) Step -1
                         .saveAllButton.Enabled = False
                         .saveOneOnly.Enabled = False
@@ -32,7 +34,7 @@ Module pmSaveFile
                         ' Answers go after the questions, so one PDF holds both.
                         .questionPreview.AppendText(.answerPreview.Text)
                         'create name for each worksheet if more than one
-                        tempName = LTrim(saveFile.FileName.Remove(Len(tempName) - 4, 4))
+                        tempName = LTrim(System.IO.Path.ChangeExtension(saveFile.FileName, Nothing))
                         wsName = If(saveType = 1, tempName & ".pdf", (tempName & " ") & page & ".pdf")
 
                         pdfClass.toPDF(.questionPreview, 0.5, 0.5, 0.5, 0.5, 8.5, 11, "", "", wsName)

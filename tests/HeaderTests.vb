@@ -47,5 +47,12 @@ Public Class HeaderTests
         Assert.Contains("7.RP.3", header.stateStandards.Items.Cast(Of String))
         header.clear.PerformClick()
         Assert.Equal("", header.title.Text)
+
+        ' A standard longer than the title cuts the title so that the two make 30 characters.
+        header.title.Text = "Quiz"
+        header.newStandard.Text = "Percents, decimals and ratio"
+        header.addStandard.PerformClick()
+        header.stateStandards.SelectedItem = "Percents, decimals and ratio"
+        Assert.Equal("Q Percents, decimals and ratio", header.title.Text)
     End Sub
 End Class

@@ -68,5 +68,11 @@ Public Class OutputTests
         assertFormInPdf(readPdf("pdftotext", name & " 2.pdf"), 1)
         Assert.True(main.saveAllButton.Enabled)
         Assert.Equal(2, IO.Directory.GetFiles(IO.Path.GetDirectoryName(name)).Length)
+
+        ' Forms saved before under the same name are not written over.
+        IO.File.WriteAllText(name & " 1.pdf", "kept")
+        answerDialog("Save As", name)
+        main.saveAllButton.PerformClick()
+        Assert.Equal("kept", IO.File.ReadAllText(name & " 1.pdf"))
     End Sub
 End Class

@@ -60,6 +60,22 @@ Public Class WorksheetTests
     End Sub
 
     <Fact>
+    Sub RatioChoicesAreInLowestTermsWhenTheKeyIs()
+        ' 0.97 is 97/100 in lowest terms; choices near it over 100 are lowest terms only when odd and
+        ' not a multiple of 5.
+        Dim main = openMain()
+        main.reduceOption.Checked = True
+        pmGetAnswer.numerator = 97
+        pmGetAnswer.denominator = 100
+        pmGetAnswer.reduced = False
+        Assert.Equal("97/100", pmGetAnswer.getAnswer(True, "ratio", 3))
+        For choice As Integer = 1 To 200
+            Dim numerator As Integer = Val(pmGetAnswer.getAnswer(False, "ratio", 3))
+            Assert.True(numerator Mod 2 <> 0 And numerator Mod 5 <> 0, numerator & "/100 is not in lowest terms")
+        Next
+    End Sub
+
+    <Fact>
     Sub FreeResponseLeavesRoomAndPutsAnswersInKey()
         Dim main = openMain()
         main.openEnded.Checked = True
