@@ -9,7 +9,7 @@ Public Class fPreview
     Private pdfClass As New library.printRTB
     Dim lastNumber As Integer
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles generateForms.Click
+    Private Sub generateForms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles generateForms.Click
         generateForms.Enabled = False
         preview.Enabled = True
         ' pageNum is 1-based and ranges over the generated forms.
@@ -458,10 +458,10 @@ Public Class fPreview
     End Sub
 
     ''' <summary>
-    ''' Despite the name, this runs on every text change. Any change to the form count invalidates
-    ''' what was generated, so print, save, preview and clear are switched off.
+    ''' Any change to the form count invalidates what was generated, so print, save, preview and
+    ''' clear are switched off.
     ''' </summary>
-    Private Sub numForms_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numForms.TextChanged
+    Private Sub numForms_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numForms.TextChanged
         printFile.Enabled = False
         saveOneOnly.Enabled = False
         saveAllButton.Enabled = False
