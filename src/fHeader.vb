@@ -1,5 +1,5 @@
 Public Class fHeader
-    Public wsHeaderName, wsHeaderTitle, dummyTitle, currentLine, currentData As String
+    Public dummyTitle As String
     Public overlength As Integer
     Private Sub clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clear.Click
         newStandard.Text = "Type here to add."

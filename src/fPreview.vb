@@ -1,12 +1,9 @@
 Public Class fPreview
 
     ''' <summary>
-    ''' number and place hold the last sample ratio and rounding places; lastNumber holds the
-    ''' previous problems-per-page value.
+    ''' place holds the last rounding places; lastNumber holds the previous problems-per-page value.
     ''' </summary>
-    Dim number As Decimal
     Dim place As Integer
-    Private pdfClass As New library.printRTB
     Dim lastNumber As Integer
 
     Private Sub generateForms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles generateForms.Click
@@ -239,10 +236,6 @@ Public Class fPreview
 
     Private Sub numerator_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numerator.ValueChanged
         place = Convert.ToInt32(decimalPlaces.Value)
-        ' The designer sets the denominator minimum to 10, so the interface never supplies zero.
-        If denominator.Value <> 0 Then
-            number = numerator.Value / denominator.Value
-        End If
         ' Math.Round on Decimal rounds halves to even. With 1/8 at 2 places the tooltip shows
         ' 0.12, and the percent form shows 12.00% because the scale of the rounded value is kept.
         ToolTip1.SetToolTip(ratioToDecimal, numerator.Value & "/" & denominator.Value & " = " & Math.Round(numerator.Value / denominator.Value, place))
@@ -255,9 +248,6 @@ Public Class fPreview
 
     Private Sub denominator_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles denominator.ValueChanged
         place = Convert.ToInt32(decimalPlaces.Value)
-        If denominator.Value <> 0 Then
-            number = numerator.Value / denominator.Value
-        End If
         ToolTip1.SetToolTip(ratioToDecimal, numerator.Value & "/" & denominator.Value & " = " & Math.Round(numerator.Value / denominator.Value, place))
         ToolTip1.SetToolTip(ratioToPercent, numerator.Value & "/" & denominator.Value & " = " & Math.Round(numerator.Value / denominator.Value, place) * 100 & "%")
         ToolTip1.SetToolTip(integerToInteger, numerator.Value & " is what percent of " & denominator.Value & "?")
@@ -267,9 +257,6 @@ Public Class fPreview
 
     Private Sub decimalPlaces_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles decimalPlaces.ValueChanged
         place = Convert.ToInt32(decimalPlaces.Value)
-        If denominator.Value <> 0 Then
-            number = numerator.Value / denominator.Value
-        End If
         ToolTip1.SetToolTip(ratioToDecimal, numerator.Value & "/" & denominator.Value & " = " & Math.Round(numerator.Value / denominator.Value, place))
         ToolTip1.SetToolTip(ratioToPercent, numerator.Value & "/" & denominator.Value & " = " & Math.Round(numerator.Value / denominator.Value, place) * 100 & "%")
         ToolTip1.SetToolTip(decimalToRatio, Math.Round(numerator.Value / denominator.Value, place) & " = " & numerator.Value & "/" & denominator.Value)

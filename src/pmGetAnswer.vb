@@ -8,7 +8,6 @@ Module pmGetAnswer
     Public reduced As Boolean
 
     Public Function getAnswer(valid As Boolean, answerType As String, questionType As Integer)
-        Dim answer As Object
         Dim decimall As Double
         Dim ratio As Object
         Dim firstTemp, secondTemp, lastDigit, lowest, x As Integer
@@ -240,7 +239,7 @@ Module pmGetAnswer
                 End Select
             End If
         End With
-        Return answer
+        Return Nothing
     End Function
 
     Public Function createQuestion(questionType As Integer) As String

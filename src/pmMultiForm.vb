@@ -1,7 +1,6 @@
 Module pmMultiForm
-    Dim place, i, temp, rand, numerator, denominator, count As Integer
+    Dim temp, rand As Integer
     Dim questionIndex(), answerIndex() As Integer
-    Dim tempNumber, tempAnswer As Decimal
 
     Public wsQues()() As String
     Public wsAns()() As String

@@ -18,16 +18,8 @@ Module pmQuesType
     ''' getLetter returns for that slot.
     ''' </summary>
     Public p() As Integer
-    Dim answerType() As String = {"percent", "ratio", "decimal"}
-    Private tempCount As Integer
-    Private quesType As Integer
     Private place As Integer
-    Private lastIndex As Integer
     Private counter As Integer
-    Private numerator As Integer
-    Private denominator As Integer
-    Private tempAnswer As Decimal
-    Private tempRatio As String
     Public totalQuestions As Integer
     Public totalTries As Integer
 

@@ -8,7 +8,6 @@ Module pmSaveFile
     ''' pageNum.Maximum to 1.
     ''' </summary>
     Sub save(saveType As Integer)
-        If fHeader.title.Text <> "" Then wsName = fHeader.title.Text
         Dim i As Integer
         Dim page As Object
         With fPreview
@@ -24,8 +23,6 @@ Module pmSaveFile
                         .saveAllButton.Enabled = False
                         .saveOneOnly.Enabled = False
                         .Cursor = Cursors.WaitCursor
-
-                        tempName = saveFile.FileName
 
                         .questionPreview.Clear()
                         .answerPreview.Clear()
@@ -56,6 +53,5 @@ Module pmSaveFile
 
             .Cursor = Cursors.Default
         End With
-        wsName = ""
     End Sub
 End Module
