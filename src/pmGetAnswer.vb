@@ -8,7 +8,7 @@ Module pmGetAnswer
     Public reduced As Boolean
 
     Public Function getAnswer(valid As Boolean, answerType As String, questionType As Integer)
-        Dim decimall As Double
+        Dim rounded As Double
         Dim ratio As Object
         Dim firstTemp, secondTemp, lastDigit, lowest, x As Integer
         Dim decimalPlaces As Integer
@@ -72,19 +72,19 @@ Module pmGetAnswer
                 End If
                 Select Case answerType
                     Case "decimal" 'decimal
-                        decimall = Math.Round(tempDecimal, decimalPlaces)
+                        rounded = Math.Round(tempDecimal, decimalPlaces)
                         ' "F" gives exactly decimalPlaces digits, e.g. 0.4 with 2 places gives
                         ' "0.40".
-                        Return decimall.ToString(String.Format("F{0}", decimalPlaces))
+                        Return rounded.ToString(String.Format("F{0}", decimalPlaces))
                     Case "percent" 'percent
                         If questionType = 7 Or questionType = 2 Or questionType = 4 Then
-                            decimall = Math.Round(tempDecimal, decimalPlaces)
+                            rounded = Math.Round(tempDecimal, decimalPlaces)
                             ' "P" multiplies by 100, so two fewer digits keeps the same precision,
                             ' e.g. 0.375 with 3 places shows as 37.5 %.
-                            Return decimall.ToString(String.Format("P{0}", decimalPlaces - 2))
+                            Return rounded.ToString(String.Format("P{0}", decimalPlaces - 2))
                         Else
-                            decimall = Math.Round(tempDecimal, decimalPlaces)
-                            Return decimall.ToString(String.Format("P{0}", decimalPlaces - 2))
+                            rounded = Math.Round(tempDecimal, decimalPlaces)
+                            Return rounded.ToString(String.Format("P{0}", decimalPlaces - 2))
                         End If
                     Case "ratio"
                         If questionType = 3 Or questionType = 4 Then
@@ -153,12 +153,12 @@ Module pmGetAnswer
             Else
                 Select Case answerType
                     Case "decimal"
-                        decimall = Math.Round(tempAnswer, decimalPlaces)
-                        Return decimall.ToString(String.Format("F{0}", decimalPlaces))
+                        rounded = Math.Round(tempAnswer, decimalPlaces)
+                        Return rounded.ToString(String.Format("F{0}", decimalPlaces))
                     Case "percent"
                         If questionType = 7 Or questionType = 2 Or questionType = 4 Then
-                            decimall = Math.Round(tempAnswer, decimalPlaces)
-                            Return decimall.ToString(String.Format("P{0}", decimalPlaces - 2))
+                            rounded = Math.Round(tempAnswer, decimalPlaces)
+                            Return rounded.ToString(String.Format("P{0}", decimalPlaces - 2))
                         End If
                     Case "ratio"
                         If questionType = 3 Or questionType = 4 Then
@@ -243,7 +243,7 @@ Module pmGetAnswer
     End Function
 
     Public Function createQuestion(questionType As Integer) As String
-        Dim decimal2 As String 'decimal
+        Dim ratio As String
         Dim question As String
         Dim decimalPlaces As Integer
 
@@ -272,8 +272,8 @@ Module pmGetAnswer
             Case 1
                 ' The loop above already guarantees a non-zero remainder, so the ratio arm is
                 ' used. IIf still evaluates both arms.
-                decimal2 = IIf(numerator Mod denominator <> 0, getAnswer(True, "ratio", 1), numerator / denominator & ".0")
-                question = "Convert " & decimal2 & " to a decimal."
+                ratio = IIf(numerator Mod denominator <> 0, getAnswer(True, "ratio", 1), numerator / denominator & ".0")
+                question = "Convert " & ratio & " to a decimal."
             Case 2
                 question = "Convert " & getAnswer(True, "ratio", 2) & " to a percent."
             Case 3

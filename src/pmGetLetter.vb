@@ -3,20 +3,20 @@ Module pmGetLetter
     ''' Maps a choice position 0 to 3 to letters A to D; any other value gives an empty string.
     ''' </summary>
     Public Function getLetter(x As Integer) As String
-        Dim image As String = ""
+        Dim letter As String = ""
 
         Select Case x
             Case 0
-                image = "A"
+                letter = "A"
             Case 1
-                image = "B"
+                letter = "B"
             Case 2
-                image = "C"
+                letter = "C"
             Case 3
-                image = "D"
+                letter = "D"
 
         End Select
 
-        Return image
+        Return letter
     End Function
 End Module

@@ -7,7 +7,7 @@ Module pmMultiForm
     Public wsLetter()() As String
     Public wsAnswerPos()()() As String
     Public tempAnswerPos()()() As String
-    Public wsP()() As String
+    Public wsCorrectPos()() As String
 
     Public numberOfForms As Integer
 
@@ -23,7 +23,7 @@ Module pmMultiForm
             ReDim Preserve wsAns(x)
             ReDim Preserve wsLetter(x)
             ReDim Preserve tempAnswerPos(x)
-            ReDim Preserve wsP(x)
+            ReDim Preserve wsCorrectPos(x)
 
             'creates increasing array starting at 0
             For z = 0 To question.Length - 1
@@ -47,18 +47,18 @@ Module pmMultiForm
                 ReDim Preserve wsQues(x)(y)
                 ReDim Preserve wsAns(x)(y)
                 ReDim Preserve wsLetter(x)(y)
-                ReDim Preserve wsP(x)(y)
+                ReDim Preserve wsCorrectPos(x)(y)
                 ReDim Preserve tempAnswerPos(x)(y)
 
                 'loads ques & ans based on arranged order of index
                 wsQues(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, question(questionIndex(y)), question(y))
                 ' The same index is used across all parallel arrays, so each question stays with
-                ' its answer, choices, letter and p.
+                ' its answer, choices, letter and correctPos.
                 wsAns(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, answer(questionIndex(y)), answer(y))
                 wsAnswerPos(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, answerPos(questionIndex(y)), answerPos(y))
                 tempAnswerPos(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, answerPos(questionIndex(y)), answerPos(y))
                 wsLetter(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, letter(questionIndex(y)), letter(y))
-                wsP(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, p(questionIndex(y)), p(y))
+                wsCorrectPos(x)(y) = IIf(fPreview.toggleQuestions.Checked = True, correctPos(questionIndex(y)), correctPos(y))
 
                 If fPreview.toggleAnswers.Checked = True Then
                     For z = 0 To 3
@@ -82,7 +82,7 @@ Module pmMultiForm
                         wsAnswerPos(x)(y)(z) = tempAnswerPos(x)(y)(answerIndex(z))
 
                         'at the end of the loop getLetter()
-                        If answerIndex(z) = wsP(x)(y) Then
+                        If answerIndex(z) = wsCorrectPos(x)(y) Then
                             wsLetter(x)(y) = getLetter(z)
                         End If
                     Next

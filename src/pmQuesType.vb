@@ -1,8 +1,8 @@
 Imports WindowsApplication1.pmGetLetter
 Imports WindowsApplication1.pmGetAnswer
 ''' <summary>
-''' Fills question, answer, answerPos, letter and p in parallel; the same index is the same question
-''' in each.
+''' Fills question, answer, answerPos, letter and correctPos in parallel; the same index is the same
+''' question in each.
 ''' </summary>
 Module pmQuesType
     Public randum As New Random(DateTime.Now.Millisecond)
@@ -14,10 +14,10 @@ Module pmQuesType
     Public answerPos()() As String
     Public letter() As String
     ''' <summary>
-    ''' p(i) is the 0-based slot, 0 to 3, of the correct choice in answerPos(i); letter(i) is what
-    ''' getLetter returns for that slot.
+    ''' correctPos(i) is the 0-based slot, 0 to 3, of the correct choice in answerPos(i); letter(i) is
+    ''' what getLetter returns for that slot.
     ''' </summary>
-    Public p() As Integer
+    Public correctPos() As Integer
     Private place As Integer
     Private counter As Integer
     Public totalQuestions As Integer
@@ -100,12 +100,12 @@ Module pmQuesType
                     ReDim Preserve answer(counter)
                     ReDim Preserve answerPos(counter)
                     ReDim Preserve letter(counter)
-                    ReDim Preserve p(counter)
+                    ReDim Preserve correctPos(counter)
                     Dim tempArray As New ArrayList
                     Dim ansList As String
                     ' Rnd is in [0, 1), so this gives 0 to 3.
-                    p(counter) = Int(Rnd() * 4)
-                    letter(counter) = pmGetLetter.getLetter(p(counter))
+                    correctPos(counter) = Int(Rnd() * 4)
+                    letter(counter) = pmGetLetter.getLetter(correctPos(counter))
 
                     totalTries = 0
 
@@ -127,11 +127,11 @@ Module pmQuesType
 
                             'get random answer for the incorrect answer locations
                             Do While tempArray.Count < 4
-                                ' The correct answer goes in when the list is exactly p long, so
-                                ' it lands at index p. Duplicates are skipped, and the loop runs
+                                ' The correct answer goes in when the list is exactly correctPos long,
+                                ' so it lands at index correctPos. Duplicates are skipped, and the loop runs
                                 ' until four distinct strings exist. IIf evaluates both branches,
                                 ' so getAnswer(False, ...) runs on every pass.
-                                ansList = IIf(tempArray.Count = p(counter), answer(counter), pmGetAnswer.getAnswer(False, "decimal", 1))
+                                ansList = IIf(tempArray.Count = correctPos(counter), answer(counter), pmGetAnswer.getAnswer(False, "decimal", 1))
                                 If Not tempArray.Contains(ansList) Then
                                     tempArray.Add(ansList)
                                 End If
@@ -146,7 +146,7 @@ Module pmQuesType
                             Loop While totalTries <> 500
                             answer(counter) = pmGetAnswer.getAnswer(True, "percent", 2)
                             Do While tempArray.Count < 4
-                                ansList = IIf(tempArray.Count = p(counter), answer(counter), pmGetAnswer.getAnswer(False, "percent", 2))
+                                ansList = IIf(tempArray.Count = correctPos(counter), answer(counter), pmGetAnswer.getAnswer(False, "percent", 2))
                                 If Not tempArray.Contains(ansList) Then
                                     tempArray.Add(ansList)
                                 End If
@@ -162,7 +162,7 @@ Module pmQuesType
                             answer(counter) = pmGetAnswer.getAnswer(True, "ratio", 3)
                             'get random answer for the incorrect answer locations
                             Do While tempArray.Count < 4
-                                ansList = IIf(tempArray.Count = p(counter), answer(counter), pmGetAnswer.getAnswer(False, "ratio", 3))
+                                ansList = IIf(tempArray.Count = correctPos(counter), answer(counter), pmGetAnswer.getAnswer(False, "ratio", 3))
                                 If Not tempArray.Contains(ansList) Then
                                     tempArray.Add(ansList)
                                 End If
@@ -177,7 +177,7 @@ Module pmQuesType
                             Loop While totalTries <> 500
                             answer(counter) = pmGetAnswer.getAnswer(True, "ratio", 4)
                             Do While tempArray.Count < 4
-                                ansList = IIf(tempArray.Count = p(counter), answer(counter), pmGetAnswer.getAnswer(False, "ratio", 4))
+                                ansList = IIf(tempArray.Count = correctPos(counter), answer(counter), pmGetAnswer.getAnswer(False, "ratio", 4))
                                 If Not tempArray.Contains(ansList) Then
                                     tempArray.Add(ansList)
                                 End If
@@ -194,7 +194,7 @@ Module pmQuesType
                             ' loop, formatted to place decimals: 0.3746 with place 2 gives "0.37".
                             answer(counter) = pmGetAnswer.deciAnswer.ToString(String.Format("F{0}", place))
                             Do While tempArray.Count < 4
-                                ansList = IIf(tempArray.Count = p(counter), answer(counter), pmGetAnswer.getAnswer(False, "sum", 5))
+                                ansList = IIf(tempArray.Count = correctPos(counter), answer(counter), pmGetAnswer.getAnswer(False, "sum", 5))
                                 If Not tempArray.Contains(ansList) Then
                                     tempArray.Add(ansList)
                                 End If
@@ -209,7 +209,7 @@ Module pmQuesType
                             Loop While totalTries <> 500
                             answer(counter) = pmGetAnswer.deciAnswer.ToString(String.Format("F{0}", place))
                             Do While tempArray.Count < 4
-                                ansList = IIf(tempArray.Count = p(counter), answer(counter), pmGetAnswer.getAnswer(False, "difference", 6))
+                                ansList = IIf(tempArray.Count = correctPos(counter), answer(counter), pmGetAnswer.getAnswer(False, "difference", 6))
                                 If Not tempArray.Contains(ansList) Then
                                     tempArray.Add(ansList)
                                 End If
@@ -224,7 +224,7 @@ Module pmQuesType
                             Loop While totalTries <> 500
                             answer(counter) = pmGetAnswer.getAnswer(True, "percent", 7)
                             Do While tempArray.Count < 4
-                                ansList = IIf(tempArray.Count = p(counter), answer(counter), pmGetAnswer.getAnswer(False, "percent", 7))
+                                ansList = IIf(tempArray.Count = correctPos(counter), answer(counter), pmGetAnswer.getAnswer(False, "percent", 7))
                                 If Not tempArray.Contains(ansList) Then
                                     tempArray.Add(ansList)
                                 End If
@@ -243,9 +243,9 @@ Module pmQuesType
                             dAnswer = (pmGetAnswer.tempPercent * pmGetAnswer.tempNumber) / 100
                             answer(counter) = dAnswer.ToString(String.Format("F{0}", IIf(place < 2, 2, place)))
                             Do While tempArray.Count < 4
-                                ' Filling slot p first, together with the Count = p check below,
-                                ' keeps distractors out of the correct slot.
-                                If tempArray.Count = p(counter) Then tempArray.Add(answer(counter))
+                                ' Filling slot correctPos first, together with the Count = correctPos
+                                ' check below, keeps distractors out of the correct slot.
+                                If tempArray.Count = correctPos(counter) Then tempArray.Add(answer(counter))
                                 Dim tempDec As Decimal
                                 'makes sure wrong answer isn't correct answer again
                                 Do
@@ -259,7 +259,7 @@ Module pmQuesType
                                     ' 2.
                                     tempDec = tempDec.ToString(String.Format("F{0}", place))
                                 Loop While tempDec = answer(counter)
-                                If Not tempArray.Contains(tempDec) And Not tempArray.Count = p(counter) Then
+                                If Not tempArray.Contains(tempDec) And Not tempArray.Count = correctPos(counter) Then
                                     tempArray.Add(tempDec)
                                 End If
                             Loop
