@@ -101,11 +101,11 @@ Public Class fHeader
         newStandard.Clear()
     End Sub
     Private Sub instructions_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles instructions.TextChanged
-        ' Shows the characters left of MaxLength 75; 20 typed shows 55.
-        instructionCount.Text = 75 - Len(instructions.Text)
+        ' Shows the characters left; with MaxLength 75, 20 typed shows 55.
+        instructionCount.Text = instructions.MaxLength - Len(instructions.Text)
     End Sub
 
     Private Sub title_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles title.TextChanged
-        titleCount.Text = 50 - Len(title.Text)
+        titleCount.Text = title.MaxLength - Len(title.Text)
     End Sub
 End Class

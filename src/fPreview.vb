@@ -10,7 +10,7 @@ Public Class fPreview
         generateForms.Enabled = False
         preview.Enabled = True
         ' pageNum is 1-based and ranges over the generated forms.
-        pageNum.Maximum = CType(Val(numForms.SelectedItem), Decimal)
+        pageNum.Maximum = Val(numForms.SelectedItem)
 
         ' The shared lists from the previous run must be emptied before questionType() refills
         ' them. Otherwise old questions would mix into the new worksheets.
@@ -129,9 +129,9 @@ Public Class fPreview
                     If currFont.Size = 12 Then
 
                         If z = 0 Then
-                            userViewQuestions.SelectionFont = New Font(currFont.Name, CType(7.5, Single), currFont.Style)
+                            userViewQuestions.SelectionFont = New Font(currFont.Name, 7.5F, currFont.Style)
                         Else
-                            userViewAnswers.SelectionFont = New Font(currFont.Name, CType(7.5, Single), currFont.Style)
+                            userViewAnswers.SelectionFont = New Font(currFont.Name, 7.5F, currFont.Style)
                         End If
 
                     Else
@@ -563,7 +563,7 @@ Public Class fPreview
 
     Private Sub multChoice_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles multChoice.CheckedChanged
         maxProblems.Maximum = IIf(multChoice.Checked = True, 14, 30)
-        maxProblems.Value = IIf(multChoice.Checked = True, 14, 30)
+        maxProblems.Value = maxProblems.Maximum
 
     End Sub
 
