@@ -81,9 +81,10 @@ Module pmCreateForm
     End Function
 
     ''' <summary>
-    ''' The question number as questRepeat writes it: " 3. ", "12. ".
+    ''' The number written before question y (0-based), also the form questRepeat keeps: " 3. ",
+    ''' "12. ".
     ''' </summary>
-    Private Function number(y As Integer) As String
+    Function number(y As Integer) As String
         Return IIf(y + 1 < 10, " " & (y + 1) & ". ", (y + 1) & ". ")
     End Function
 

@@ -284,7 +284,7 @@ Module pmQuesType
             For li = 0 To questList.Count - 1
                 For j = 0 To questList.Count - 1
                     If li <> j AndAlso questList(li) = questList(j) Then
-                        questRepeat.Add(IIf(li + 1 < 10, " " & (li + 1) & ". ", (li + 1) & ". "))
+                        questRepeat.Add(pmCreateForm.number(li))
                         Exit For
                     End If
                 Next
