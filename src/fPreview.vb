@@ -10,7 +10,7 @@ Public Class fPreview
         generateForms.Enabled = False
         preview.Enabled = True
         ' pageNum is 1-based and ranges over the generated forms.
-        pageNum.Maximum = Val(numForms.SelectedItem)
+        pageNum.Maximum = Val(numForms.Text)
 
         ' The shared lists from the previous run must be emptied before questionType() refills
         ' them. Otherwise old questions would mix into the new worksheets.
@@ -618,7 +618,7 @@ Public Class fPreview
             numForms.Enabled = False
 
             ' Save All is offered only for two or more forms.
-            If numForms.SelectedIndex > 0 Then
+            If Val(numForms.Text) > 1 Then
                 saveAllButton.Enabled = True
             End If
 

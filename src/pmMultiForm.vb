@@ -13,7 +13,7 @@ Module pmMultiForm
 
     Sub multiForm()
         Dim y As Integer = 0
-        numberOfForms = Val(fPreview.numForms.SelectedItem)
+        numberOfForms = Val(fPreview.numForms.Text)
 
         For x = 0 To numberOfForms - 1
             ' ReDim Preserve grows each outer array by one per form, keeping the forms already

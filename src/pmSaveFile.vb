@@ -35,7 +35,7 @@ Module pmSaveFile
                         wsName = If(saveType = 1, tempName & ".pdf", (tempName & " ") & page & ".pdf")
 
                         pdfClass.toPDF(.questionPreview, 0.5, 0.5, 0.5, 0.5, 8.5, 11, "", "", wsName)
-                        .saveAllButton.Enabled = IIf(.numForms.SelectedIndex > 0, True, False)
+                        .saveAllButton.Enabled = IIf(Val(.numForms.Text) > 1, True, False)
                         .saveOneOnly.Enabled = True
                     Next
                 End If

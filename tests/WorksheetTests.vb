@@ -28,6 +28,21 @@ Public Class WorksheetTests
         Assert.Equal("1", main.totalPagez.Text)
         Assert.Equal("Messages", main.warnings.Text)
         Assert.Equal(worksheet.TrimEnd(), main.userViewQuestions.Text.TrimEnd())
+
+        ' A count typed into the box, not picked from its list, leaves no item selected.
+        main.numForms.Focus()
+        main.numForms.SelectAll()
+        answerDialog("Percents and Decimals", "3")
+        For wait As Integer = 1 To 300
+            Application.DoEvents()
+            If main.numForms.Text = "3" Then Exit For
+            Threading.Thread.Sleep(10)
+        Next
+        main.generateForms.PerformClick()
+        main.preview.PerformClick()
+        Assert.Equal(3, pmMultiForm.numberOfForms)
+        Assert.Equal(3D, main.pageNum.Maximum)
+        Assert.True(main.saveAllButton.Enabled)
     End Sub
 
     <Fact>
